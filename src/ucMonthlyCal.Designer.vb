@@ -33,6 +33,7 @@ Partial Class ucMonthlyCal
         Me.dtpDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtpDate.Location = New System.Drawing.Point(9, 9)
         Me.dtpDate.Name = "dtpDate"
+        Me.dtpDate.ShowUpDown = True
         Me.dtpDate.Size = New System.Drawing.Size(120, 20)
         Me.dtpDate.TabIndex = 0
         '

@@ -22,7 +22,7 @@ Public Class PlayerTests
         Console.SetOut(Output)
         Try
             Bsp1.Play_Playlist(New String() {A, MainPath & "Media\missing.wav", B}, 100, False)
-            Pump(3)
+            Pump(4)
         Finally
             Console.SetOut(StdOut)
             RemoveHandler Bsp1.ErrMessage, OnError
