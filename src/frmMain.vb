@@ -26,8 +26,7 @@ Public Class frmMain
         AddHandler Bsp1.ErrMessage, AddressOf Bsp1_ErrMessage
         AddHandler Bsp1.NormalMessage, AddressOf Bsp1_NormalMessage
         Bsp1.prAudioDeviceIndex = Bsp1.GetAudioIndexByName(pSettings.AudioDeviceName)
-        CheckClientStatus()
-        ConInterfaceLanguage = pSettings.InterfaceLanguage
+        Bsp1.prInterfaceLanguage = pSettings.InterfaceLanguage
         ' The Shabbat panel computes its times for this date when it loads.
         ucAlarms1.conCivilDate = ToCivilDate(Now)
     End Sub
@@ -37,7 +36,8 @@ Public Class frmMain
         For Each c As DataGridViewColumn In dgvShabatot.Columns
             c.SortMode = DataGridViewColumnSortMode.NotSortable
         Next
-        SetMeText(pSettings.InterfaceLanguage)
+        ' Sets the window's texts too, now that the grid has its columns.
+        CheckClientStatus()
         AddHandler ucAlarms1.ucMonthlyCal1.tmrCalendar.Tick, AddressOf tmrCalendar_Tick
         conState = StateEnum.Status_current
     End Sub
@@ -119,7 +119,7 @@ Public Class frmMain
         LastRabenuTamAudio = RabenuTamAudio
     End Sub
 
-    Private Shared Function ToCivilDate(ByVal Moment As Date) As Civil_Date
+    Friend Shared Function ToCivilDate(ByVal Moment As Date) As Civil_Date
         ToCivilDate.Year = Moment.Year : ToCivilDate.Month = Moment.Month : ToCivilDate.Day = Moment.Day
         ToCivilDate.Hours = Moment.TimeOfDay.TotalHours
     End Function

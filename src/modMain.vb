@@ -83,11 +83,8 @@ Module modMain
         For i As Integer = 1 To Lines.Length - 1
             Dim Fields() As String = Lines(i).Split(Field_Sep)
             Dim dr As DataRow = DT.NewRow
-            For j As Integer = 0 To Math.Min(Fields.Length, DT.Columns.Count) - 1
-                dr(j) = Fields(j)
-            Next
-            For j As Integer = Fields.Length To DT.Columns.Count - 1
-                dr(j) = ""
+            For j As Integer = 0 To DT.Columns.Count - 1
+                If j < Fields.Length Then dr(j) = Fields(j) Else dr(j) = ""
             Next
             DT.Rows.Add(dr)
         Next

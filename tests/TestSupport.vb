@@ -5,8 +5,7 @@
 Module TestSupport
 
     Friend Function Civil(ByVal Moment As Date) As Civil_Date
-        Civil.Year = Moment.Year : Civil.Month = Moment.Month : Civil.Day = Moment.Day
-        Civil.Hours = Moment.TimeOfDay.TotalHours
+        Return frmMain.ToCivilDate(Moment)
     End Function
 
     Friend Function Place(ByVal Latitude As Double, ByVal Longitude As Double, ByVal TimeZone As Single, ByVal TimeZoneId As String, ByVal IsIsrael As Boolean) As PlaceProperties
