@@ -186,13 +186,14 @@ Public Class cBassPlayer
                                 RaiseEvent ErrMessage(Err_Str)
                                 dtPlayList.Rows(i).Item(col_Enable) = False
                             Else
-                                ' Each file is test-opened here. Only files that BASS can open are
-                                ' marked Enable, and Play skips the rest.
+                                ' Each file is test-opened here and the test stream freed. Only files
+                                ' that BASS can open are marked Enable, and Play skips the rest.
                                 Dim str As Integer = Bass.BASS_StreamCreateFile(fi.FullName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT)
                                 If str = 0 Then
                                     Me.ErrorReport("OpenMediaFile", "BASS_StreamCreateFile")
                                     dtPlayList.Rows(i).Item(col_Enable) = False
                                 Else
+                                    Bass.BASS_StreamFree(str)
                                     dtPlayList.Rows(i).Item(col_Enable) = True
                                 End If
                             End If
@@ -399,6 +400,8 @@ Public Class cBassPlayer
                     If Me.myMicOnOff = True Then
                         If bErr = False Then ErrorReport("SetMicVolume", "BASS_RecordSetDevice")
                     End If
+                    ' The input setting is then made again on the initialised device.
+                    If bErr Then bErr = BASS_RecordSetInput(0, If(Me.myMicOnOff, BASSInput.BASS_INPUT_ON, BASSInput.BASS_INPUT_OFF), Me.myMicVolume)
                 Case 20
                     If Me.myMicOnOff = True Then
                         ErrorReport("SetMicVolume", "This device has a problem." & vbCrLf & "Try another microphone!")
@@ -485,10 +488,9 @@ Public Class cBassPlayer
 
 
             If dtPlayList.Rows.Count = 0 Then Exit Sub
-            ' A disabled row returns without opening a stream and leaves the timer as it was. If
-            ' the timer is running, the next tick finds no active channel and advances past the
-            ' row.
-            If dtPlayList.Rows(myAudioFilesIndex).Item(col_Enable) = False Then Exit Sub
+            ' A disabled row returns without opening a stream, with the timer running, so the next
+            ' tick finds no active channel and advances past the row.
+            If dtPlayList.Rows(myAudioFilesIndex).Item(col_Enable) = False Then Timer1.Enabled = True : Exit Sub
 
             MediaFile = dtPlayList.Rows(myAudioFilesIndex).Item(col_Filename)
             Dim Fi As New IO.FileInfo(MediaFile)
@@ -511,13 +513,14 @@ Public Class cBassPlayer
             If bErr = False Then
                 Select Case err_code
                     ' Code 4 is BUFLOST in ErrorReport's table. BASS is freed and re-initialised
-                    ' on the selected device, then the same stream is played again.
+                    ' on the selected device, then the same file is opened and played again.
                     Case 4
                         BASS_Free()
                         ' BASS device numbers are one above DevArr indexes, because
                         ' Refresh_Audio_DeviceList stores BASS device i at DevArr(i - 1). For
                         ' example, index 0 initialises BASS device 1.
                         bErr = Bass.BASS_Init(Convert.ToInt32(myDeviceIndex + 1), 44100, BASSInit.BASS_DEVICE_DEFAULT, New IntPtr(Me.prWinInt))
+                        OpenMediaFile(MediaFile)
                         bErr = BASS_ChannelPlay(stream, False)
                     Case Else
                         ErrorReport("Play", "BASS_ChannelPlay")
@@ -628,7 +631,7 @@ Public Class cBassPlayer
             Case -1 : mStrErr &= "UNKNOWN"
         End Select
         ' Codes without a case still report their number.
-        If mErrCode > 0 Then
+        If mErrCode <> 0 Then
             showMsg(mStrErr, 0, SubName & " Error Report")
         End If
     End Sub

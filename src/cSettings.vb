@@ -241,8 +241,9 @@ Public Partial Class cSettings
             Str = obj.ToString
             Cmd = "Integer"
         End If
+        ' A String's line breaks are written as LF alone, so that its CRs don't split the line.
         If obj.GetType Is GetType(String) Then
-            Str = obj.ToString
+            Str = obj.ToString.Replace(vbCr, "")
             Cmd = "String"
         End If
         If obj.GetType Is GetType(Byte) Then
@@ -266,9 +267,9 @@ Public Partial Class cSettings
     ''' </summary>
     Private Sub SetValue(ByVal str As String, ByRef obj As Object)
         Try
-            ' A String value that contains "~" keeps only the text before its first "~". A value
-            ' can also hold no CR, since lines are split on CR.
-            Dim Strs() As String = str.Split("~")
+            ' The value is all that follows the second "~", so a String may hold "~" too. Its line
+            ' breaks, saved as LF alone, are read back as CRLF.
+            Dim Strs() As String = str.Split(New Char() {"~"c}, 3)
             ' An unknown or empty type matches no Case and leaves obj unchanged.
             Select Case Strs(1)
                 Case "Boolean"
@@ -278,7 +279,7 @@ Public Partial Class cSettings
                 Case "Single"
                     obj = CSng(Strs(2))
                 Case "String"
-                    obj = Strs(2)
+                    obj = Strs(2).Replace(vbLf, vbCrLf)
                 Case "Byte"
                     obj = CByte(Strs(2))
                 Case "Point"

@@ -53,7 +53,9 @@ Public Class frmEditShabatAudioRec
                 MsgBox(ex.Message)
             End Try
         Else
-            StopPlay(sender.name)
+            ' Both buttons get the play icon back, whichever of them started the playback.
+            StopPlay(btnPlay1.Name)
+            StopPlay(btnPlay2.Name)
         End If
     End Sub
 

@@ -100,7 +100,7 @@ Public Class frmMain
 
     ''' <summary>
     ''' One calendar step: shows the moment and the coming Shabbat, and plays a window's tune when
-    ''' the window opens. A Rabenu Tam result of "" means the default tune.
+    ''' the window opens.
     ''' </summary>
     Friend Sub CheckMoment(ByVal Moment As Date)
         Dim CD As Civil_Date = ToCivilDate(Moment)
@@ -114,7 +114,7 @@ Public Class frmMain
         ucShabatAudio1.conCivilDate = CD
 
         If ShabatAudio <> NoAudio And ShabatAudio <> LastShabatAudio Then PlayAudio(ShabatAudio)
-        If pSettings.PlayRabenuTam And RabenuTamAudio <> NoAudio And RabenuTamAudio <> LastRabenuTamAudio Then PlayAudio(pSettings.DefaultShabatAudioFileName)
+        If pSettings.PlayRabenuTam And RabenuTamAudio <> NoAudio And RabenuTamAudio <> LastRabenuTamAudio Then PlayAudio(RabenuTamAudio)
         LastShabatAudio = ShabatAudio
         LastRabenuTamAudio = RabenuTamAudio
     End Sub

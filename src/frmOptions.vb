@@ -7,8 +7,8 @@ Public Class frmOptions
     ''' </summary>
     Private InterfaceLanguage As Byte
     ''' <summary>
-    ''' True means the next click plays and False means it stops. The click handler flips it after
-    ''' every call.
+    ''' True means the next click plays and False means it stops. Play_Or_Stop_Sub flips it when it
+    ''' has played or stopped.
     ''' </summary>
     Dim Play_Or_Stop As Boolean = True
     Dim LastMessage As String
@@ -59,6 +59,7 @@ Public Class frmOptions
                         Me.btnPlayManualSound.Image = My.Resources.Z_Play
                 End Select
             End If
+            Play_Or_Stop = Not sel_Play_Or_Stop
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -436,11 +437,10 @@ Public Class frmOptions
         End With
     End Sub
     ''' <summary>
-    ''' The flag flips even when Play_Or_Stop_Sub returns early or fails.
+    ''' The flag stays as it was when Play_Or_Stop_Sub returns early or fails.
     ''' </summary>
     Private Sub btnPlayDir_Click(sender As System.Object, e As System.EventArgs) Handles btnPlayManualSound.Click
         Play_Or_Stop_Sub(Play_Or_Stop, btnPlayManualSound.Name)
-        Play_Or_Stop = Not Play_Or_Stop
     End Sub
 
     ''' <summary>
@@ -481,7 +481,7 @@ Public Class frmOptions
 
     Private Sub btnSendFeedback_Click(sender As System.Object, e As System.EventArgs) Handles btnSendFeedback.Click
         ' Static locals keep their values between clicks for this form instance. They are recorded
-        ' even when sending fails or throws, so an identical retry is refused.
+        ' only when the letter is sent, so an identical retry after a failure is allowed.
         Static LastFeedback As String
         Static LastMailAddress As String
         Dim TestMessage() As String
@@ -510,6 +510,8 @@ Public Class frmOptions
 
             If Success Then
                 MsgBox(TestMessage3(InterfaceLanguage))
+                LastFeedback = Me.txtFeedback.Text
+                LastMailAddress = Me.txtMailAddress.Text
             Else
                 MsgBox("Feedback Failed")
             End If
@@ -517,9 +519,6 @@ Public Class frmOptions
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-
-        LastFeedback = Me.txtFeedback.Text
-        LastMailAddress = Me.txtMailAddress.Text
     End Sub
     Private Sub btnPdf_Click(sender As System.Object, e As System.EventArgs)
         Try
@@ -537,6 +536,7 @@ Public Class frmOptions
             System.Diagnostics.Process.Start(MainPath + "choveret.pdf")
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -589,7 +589,7 @@ Public Class frmOptions
             p.Start()
 
         Catch ex As Exception
-            p.Kill()
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -606,7 +606,7 @@ Public Class frmOptions
             p.StartInfo.FileName = MainPath + "CleverSign.pdf"
             p.Start()
         Catch ex As Exception
-            p.Kill()
+            MsgBox(ex.Message)
         End Try
 
     End Sub

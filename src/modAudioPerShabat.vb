@@ -145,7 +145,7 @@ Module modAudioPerShabat
         Dim CandleDate As Hebrew_Date = CivilDateToHebrew_Date(selCivilDate, TP.nTimeZone)
         Dim SaturdayHebDate As Hebrew_Date = CivilDateToHebrew_Date(AddDaysToCivilDate(selCivilDate, 1), TP.nTimeZone)
         Dim RetVal As Boolean = True
-        Dim MyShabat As String = ""
+        Dim MyShabat As String = pSettings.DefaultShabatAudioFileName
         Dim DurationSeconds As Int16 = CShort(pSettings.DefaultShabatAudioDuration)
         hagName = Chag_Shabat_By_CivilDate(CivilDateToJD(selCivilDate, TP.nTimeZone), TP)
         ' This is the same pair of parts as in CheckAudioPerShabat, in reverse order. Only that

@@ -44,7 +44,7 @@ Module ModChangesFunctions
 
     Public Function Temp8_5(ByVal TP As PlaceProperties) As BaseTime
         With Temp8_5
-            If IsChool(TP) Then .Num = -0.833 Else .Num = -0.833
+            If IsChool(TP) Then .Num = -8.5 Else .Num = -8.5
             .Type = "Nightfall 8.5"
             .ConsiderLocationAlt = False
         End With
@@ -176,7 +176,7 @@ Module ModChangesFunctions
                 b = Mid(LongString, SI1 + 1, Len(LongString) - SI1)
 
             Else
-                b = Mid(LongString, SI1 + 1, SI2 - SI1)
+                b = Mid(LongString, SI1 + 1, SI2 - SI1 - 1)
 
 
 

@@ -73,4 +73,19 @@ Public Class CalendarTests
         Assert.That(Delay, [Is].InRange(3 * 60, 6 * 60))
     End Sub
 
+    <Test>
+    Public Sub NightfallAtEightAndAHalfDegreesComesAfterSunset()
+        Dim JD As Double = CivilDateToJD(Civil(#12/18/2026#), Jerusalem.nTimeZone)
+        Dim Sunset As Double = Set_Rise_JD(JD, Jerusalem, "Sun", -0.833, "Setting")
+        Dim Nightfall As Double = Set_Rise_JD(JD, Jerusalem, "Sun", Temp8_5(Jerusalem).Num, "Setting")
+        Assert.That((Nightfall - Sunset) * 24 * 60, [Is].InRange(30, 45))
+    End Sub
+
+    <Test>
+    Public Sub LongTextSplitsIntoThreeWords()
+        Dim a As String = "", b As String = "", c As String = ""
+        LongTo3("  ערב   שבת קודש שלום ", c, b, a)
+        Assert.That(New String() {a, b, c}, [Is].EqualTo(New String() {"ערב", "שבת", "קודש שלום"}))
+    End Sub
+
 End Class

@@ -54,4 +54,26 @@ Public Class OptionsTests
         Assert.That(IO.File.ReadAllText(Outbox), Does.Contain("From: user@example.com").And.Contain("תודה"))
     End Sub
 
+    <Test>
+    Public Sub RemoteControlAndBrochureThatCannotStartSayWhy()
+        Dim Files() As String = {MainPath & "TeamViewerQS_he.exe", MainPath & "CleverSign.pdf"}
+        Dim Buttons() As Button = {Options.btnTeamViewer, Options.btnProspect}
+        Dim Pages() As TabPage = {Options.tpOthers, Options.tpCleverSign}
+        For i As Integer = 0 To 1
+            IO.File.Move(Files(i), Files(i) & ".away")
+            Try
+                Options.Tc1.SelectedTab = Pages(i)
+                Application.DoEvents()
+                Dim Shown As Integer = 0
+                AnswerModal(Sub() Buttons(i).PerformClick(), Sub(f)
+                                                                 Shown += 1
+                                                                 f.Close()
+                                                             End Sub)
+                Assert.That(Shown, [Is].EqualTo(1), Files(i))
+            Finally
+                IO.File.Move(Files(i) & ".away", Files(i))
+            End Try
+        Next
+    End Sub
+
 End Class

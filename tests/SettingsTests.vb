@@ -12,6 +12,7 @@ Public Class SettingsTests
         s.PlaceName = "ניו יורק" : s.SunsetMinutes_1 = 25 : s.Round_Rule_Candles = Round_Next
         s.PlayRabenuTam = True : s.RabenuTamMinutes = "90" : s.Location = New Point(10, 20)
         s.MeSize = New Size(800, 600) : s.Mic_Volume = 0.5 : s.InternetConnection = True
+        s.Comments = "שורה ראשונה" & vbCrLf & "שנייה ~ 2"
         s.SaveSettings(SettingFile)
         Dim r As New cSettings
         r.LoadSettingFromFile(SettingFile)
@@ -23,6 +24,7 @@ Public Class SettingsTests
         Assert.That(r.Location, [Is].EqualTo(New Point(10, 20)))
         Assert.That(r.MeSize, [Is].EqualTo(New Size(800, 600)))
         Assert.That(r.Mic_Volume, [Is].EqualTo(0.5F))
+        Assert.That(r.Comments, [Is].EqualTo(s.Comments))
     End Sub
 
     <Test>
