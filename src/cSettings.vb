@@ -46,7 +46,7 @@ Public Partial Class cSettings
     Public useless17 As String
     Public useless18 As String
     Public useless12 As String
-    Public useless19 As String ' Yishuv
+    Public AlarmYishuv As String
     Public Mic_ON_OFF As Boolean
     Public Mic_Volume As Single
     Public Request_Sended As Boolean
@@ -125,7 +125,7 @@ Public Partial Class cSettings
                         SetValue(SetArray(41), useless17)
                         SetValue(SetArray(42), useless18)
                         SetValue(SetArray(43), useless12)
-                        SetValue(SetArray(44), useless19)
+                        SetValue(SetArray(44), AlarmYishuv)
 
                         SetValue(SetArray(45), Mic_ON_OFF)
                         SetValue(SetArray(46), Mic_Volume)
@@ -201,7 +201,7 @@ Public Partial Class cSettings
         StrArray(41) = GetStringFromObj(useless17, "useless17")
         StrArray(42) = GetStringFromObj(useless18, "useless18")
         StrArray(43) = GetStringFromObj(useless12, "useless12")
-        StrArray(44) = GetStringFromObj(useless19, "AlarmYishuv")
+        StrArray(44) = GetStringFromObj(AlarmYishuv, "AlarmYishuv")
 
         StrArray(45) = GetStringFromObj(Mic_ON_OFF, "Mic_ON_OFF")
         StrArray(46) = GetStringFromObj(Mic_Volume, "Mic_Volume")

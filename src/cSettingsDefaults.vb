@@ -56,7 +56,7 @@ Public Partial Class cSettings
         useless17 = ""
         useless18 = ""
         useless12 = ""
-        useless19 = ""
+        AlarmYishuv = ""
         Mic_ON_OFF = False
         Mic_Volume = 1
         Request_Sended = False

@@ -166,7 +166,7 @@ Public Class frmOptions
     ''' The Focused check limits this to user picks. The Items.Clear and Text assignment in Load
     ''' also raise this event and must not overwrite the saved device.
     ''' </summary>
-    Private Sub cmbAlarmDevices_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbAudioDevices.SelectedIndexChanged
+    Private Sub cmbAudioDevices_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbAudioDevices.SelectedIndexChanged
         If Me.cmbAudioDevices.Focused Then
             Bsp1.prAudioDeviceIndex = Me.cmbAudioDevices.SelectedIndex
             pSettings.AudioDeviceIndex = Me.cmbAudioDevices.SelectedIndex
@@ -302,7 +302,7 @@ Public Class frmOptions
     Private Sub lblLicenceState_CursorChanged(sender As Object, e As System.EventArgs)
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkMail.LinkClicked
+    Private Sub lnkMail_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkMail.LinkClicked
         Dim LINK As String = ""
 
         Try
@@ -439,7 +439,7 @@ Public Class frmOptions
     ''' <summary>
     ''' The flag stays as it was when Play_Or_Stop_Sub returns early or fails.
     ''' </summary>
-    Private Sub btnPlayDir_Click(sender As System.Object, e As System.EventArgs) Handles btnPlayManualSound.Click
+    Private Sub btnPlayManualSound_Click(sender As System.Object, e As System.EventArgs) Handles btnPlayManualSound.Click
         Play_Or_Stop_Sub(Play_Or_Stop, btnPlayManualSound.Name)
     End Sub
 
@@ -527,7 +527,7 @@ Public Class frmOptions
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub Panel2_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles pnlLeft.Paint
+    Private Sub pnlLeft_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles pnlLeft.Paint
 
     End Sub
 
@@ -571,9 +571,9 @@ Public Class frmOptions
             ' be ended, the user is asked to close it and nothing is started.
             Processes = System.Diagnostics.Process.GetProcesses()
 
-            For Each Kill As Process In Processes
-                If Kill.ProcessName.ToLower.Contains("teamviewer") Then
-                    Kill.Kill()
+            For Each RunningProcess As Process In Processes
+                If RunningProcess.ProcessName.ToLower.Contains("teamviewer") Then
+                    RunningProcess.Kill()
                 End If
             Next
 

@@ -195,7 +195,7 @@ Module modAudioPerShabat
         Dim SaturdayHebDate As Hebrew_Date = CivilDateToHebrew_Date(AddDaysToCivilDate(selCivilDate, 1), TP.nTimeZone)
         Dim RetVal As Boolean = True
         Dim hagName As String
-        Dim ConstCNS As Int16
+        Dim MinutesBeforeSunSet As Int16
         Dim DurationSeconds As Int16
         hagName = Chag_Shabat_By_CivilDate(CivilDateToJD(selCivilDate, TP.nTimeZone), TP)
         RetVal = hagName = "חול&חג-שבת"
@@ -302,7 +302,7 @@ Module modAudioPerShabat
                             MyShabat = pSettings.DefaultShabatAudioFileName
                             DurationSeconds = CShort(pSettings.DefaultShabatAudioDuration)
                         End If
-                        ConstCNS = CShort(pSettings.SunsetMinutes_1)
+                        MinutesBeforeSunSet = CShort(pSettings.SunsetMinutes_1)
                     Case 1
                         If MyRowIndex >= 0 Then
                             DurationSeconds = CShort(Val(DvAudioPerShabat(MyRowIndex).Item(Audio_Duration_B).ToString))
@@ -311,7 +311,7 @@ Module modAudioPerShabat
                             MyShabat = pSettings.DefaultShabatAudioFileName
                             DurationSeconds = CShort(pSettings.DefaultShabatAudioDuration)
                         End If
-                        ConstCNS = CShort(pSettings.SunsetMinutes_2)
+                        MinutesBeforeSunSet = CShort(pSettings.SunsetMinutes_2)
                 End Select
 
                 ' An empty file name or a zero duration in a row falls back to the defaults, for
@@ -321,7 +321,7 @@ Module modAudioPerShabat
 
                 ' CShort throws OverflowException when the offset is above 546 minutes (546 × 60 =
                 ' 32760).
-                If CheckTimeAudioPerShabat(selCivilDate, TP, CShort(ConstCNS * 60), DurationSeconds) Then Return MyShabat
+                If CheckTimeAudioPerShabat(selCivilDate, TP, CShort(MinutesBeforeSunSet * 60), DurationSeconds) Then Return MyShabat
             End If
         Next
         Return NoAudio

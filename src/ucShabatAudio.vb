@@ -151,9 +151,9 @@ Public Class ucShabatAudio
             ' later. With sec = 68400, 72 minutes and 120 seconds, it starts at 20:12:00 and ends
             ' at 20:14:00.
             Zman = Zman.AddSeconds(sec + Val(pSettings.RabenuTamMinutes) * 60)
-            Dim seconds As String = "סיום " & Format(Zman.AddSeconds(Duration), " HH:mm:ss")
-            Dim dtString As String = "התחלה" & Format(Zman, " HH:mm:ss")
-            lblRt.Text = dtString & vbCrLf & seconds
+            Dim EndString As String = "סיום " & Format(Zman.AddSeconds(Duration), " HH:mm:ss")
+            Dim StartString As String = "התחלה" & Format(Zman, " HH:mm:ss")
+            lblRt.Text = StartString & vbCrLf & EndString
 
         Else
             lblRt.Text = "---"
@@ -230,7 +230,7 @@ Public Class ucShabatAudio
         End If
     End Sub
 
-    Private Sub nud2_ValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nud2.KeyUp
+    Private Sub nud2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nud2.KeyUp
 
     End Sub
 
