@@ -167,7 +167,7 @@ Public Class cBassPlayer
 
                         Dim fi As New IO.FileInfo(myPlaylistFiles(i))
                         If Not fi.Exists Then
-                            If pSettings.InterfaceLanguage = 1 Then
+                            If pSettings.InterfaceLanguage = eLanguage.Hebrew_SE Then
                                 Err_Str = fi.Name & vbCrLf & "הקובץ אינו קיים"
                             Else
                                 Err_Str = fi.Name & vbCrLf & "File not exist"
@@ -177,7 +177,7 @@ Public Class cBassPlayer
                         Else
 
                             If fi.Length = 0 Then
-                                If pSettings.InterfaceLanguage = 1 Then
+                                If pSettings.InterfaceLanguage = eLanguage.Hebrew_SE Then
                                     Err_Str = fi.Name & vbCrLf & "הקובץ ריק"
                                 Else
                                     Err_Str = fi.Name & vbCrLf & "Empty File"
@@ -228,9 +228,9 @@ Public Class cBassPlayer
             If My.Computer.FileSystem.DirectoryExists(myMusicDir) = False Then
                 If DirErr <> myMusicDir Then
                     Select Case pSettings.InterfaceLanguage
-                        Case 1
+                        Case eLanguage.Hebrew_SE
                             RaiseEvent ErrMessage(myMusicDir & vbCrLf & " התיקייה אינה קיימת" & vbCrLf & "prMusicDir")
-                        Case 0
+                        Case eLanguage.English
                             RaiseEvent ErrMessage(myMusicDir & vbCrLf & " Directory not exist" & vbCrLf & "prMusicDir")
                     End Select
 
@@ -269,21 +269,21 @@ Public Class cBassPlayer
             EmptyDir = dt.Rows.Count = 0
             If EmptyDir = True Then
                 Select Case pSettings.InterfaceLanguage
-                    Case 1
+                    Case eLanguage.Hebrew_SE
                         RaiseEvent ErrMessage(myMusicDir & vbCrLf & "התיקייה ריקה" & vbCrLf & "prMusicDir")
-                    Case 0
+                    Case eLanguage.English
                         RaiseEvent ErrMessage(myMusicDir & vbCrLf & "Empty directory" & vbCrLf & "prMusicDir")
                 End Select
             End If
 
             Dim dv As DataView = New DataView(dt)
 
-            ' 1 sorts by full path, which within one folder is the file name. 2 sorts by last
-            ' write time. Anything else gives the random ID order.
+            ' Music_Order_AB sorts by full path, which within one folder is the file name.
+            ' Music_Order_Date sorts by last write time. Anything else gives the random ID order.
             Select Case prMusicOrder
-                Case 1
+                Case Music_Order_AB
                     dv.Sort = "FileName"
-                Case 2
+                Case Music_Order_Date
                     dv.Sort = "Date"
                 Case Else
                     dv.Sort = "ID"
@@ -436,9 +436,9 @@ Public Class cBassPlayer
             myVolume = value
             If DevArr Is Nothing Then
                 Select Case pSettings.InterfaceLanguage
-                    Case 0
+                    Case eLanguage.English
                         RaiseEvent ErrMessage("No audio device is available" & vbCrLf & "prVolume")
-                    Case 1
+                    Case eLanguage.Hebrew_SE
                         RaiseEvent ErrMessage("אין התקני שמע זמינים" & vbCrLf & "prVolume")
                 End Select
             Else
@@ -454,7 +454,7 @@ Public Class cBassPlayer
             CloseClip()
             Me.prIsLoop = isLoop
             Me.prAudioFilesIndex = -1
-            prEvent_Type = 0
+            prEvent_Type = Event_Type_Alarm
             prPlayListFiles = Files
             prVolume = Volume
             Play()
@@ -530,7 +530,7 @@ Public Class cBassPlayer
             Timer1.Enabled = True
 
         Catch ex As Exception
-            If pSettings.InterfaceLanguage = 1 Then
+            If pSettings.InterfaceLanguage = eLanguage.Hebrew_SE Then
                 RaiseEvent ErrMessage("יש בעיה בקובץ " & vbCrLf & ex.Message & vbCrLf & MediaFile.Replace(MainPath, "") & vbCrLf & "Sub Play")
             Else
                 RaiseEvent ErrMessage("File Problem " & vbCrLf & ex.Message & vbCrLf & MediaFile.Replace(MainPath, "") & vbCrLf & "Sub Play")
@@ -548,7 +548,7 @@ Public Class cBassPlayer
         Dim Fi As New IO.FileInfo(FileName)
         mStrErr = ""
         If Fi.Length = 0 Then
-            If pSettings.InterfaceLanguage = 1 Then
+            If pSettings.InterfaceLanguage = eLanguage.Hebrew_SE Then
                 mStrErr = "הקובץ ריק"
             Else
                 mStrErr = "Empty File"
@@ -581,8 +581,8 @@ Public Class cBassPlayer
                 mStrErr &= "FILEOPEN"
                 ' Uses the language set through prInterfaceLanguage, not pSettings.
                 Select Case InterfaceLanguage
-                    Case 1 : showMsg("יש בעיה בפתיחת הקובץ" & vbCrLf & mStrErr, 0, SubName)
-                    Case 0 : showMsg("Audio File Problem" & vbCrLf & mStrErr, 0, SubName)
+                    Case eLanguage.Hebrew_SE : showMsg("יש בעיה בפתיחת הקובץ" & vbCrLf & mStrErr, eLanguage.English, SubName)
+                    Case eLanguage.English : showMsg("Audio File Problem" & vbCrLf & mStrErr, eLanguage.English, SubName)
                 End Select
             Case 3 : mStrErr &= "DRIVER"
             Case 4 : mStrErr &= "BUFLOST"
@@ -592,8 +592,8 @@ Public Class cBassPlayer
             Case 8
                 mStrErr &= "INIT"
                 Select Case InterfaceLanguage
-                    Case 1 : showMsg("יש בעיה בכרטיס הקול" & vbCrLf & mStrErr, 0, SubName)
-                    Case 0 : showMsg("Audio Device Problem" & vbCrLf & mStrErr, 0, SubName)
+                    Case eLanguage.Hebrew_SE : showMsg("יש בעיה בכרטיס הקול" & vbCrLf & mStrErr, eLanguage.English, SubName)
+                    Case eLanguage.English : showMsg("Audio Device Problem" & vbCrLf & mStrErr, eLanguage.English, SubName)
                 End Select
             Case 9 : mStrErr &= "START"
 
@@ -632,7 +632,7 @@ Public Class cBassPlayer
         End Select
         ' Codes without a case still report their number.
         If mErrCode <> 0 Then
-            showMsg(mStrErr, 0, SubName & " Error Report")
+            showMsg(mStrErr, eLanguage.English, SubName & " Error Report")
         End If
     End Sub
 
@@ -662,8 +662,8 @@ Public Class cBassPlayer
             ' Reading the count raises ErrMessage when it is 0, so every poll repeats the message.
             If DeviceCount = 0 Then
                 Select Case pSettings.InterfaceLanguage
-                    Case 0 : RaiseEvent ErrMessage("No audio device is available" & vbCrLf & "Refresh_Audio_DeviceList")
-                    Case 1 : RaiseEvent ErrMessage("אין התקני שמע זמינים" & vbCrLf & "Refresh_Audio_DeviceList")
+                    Case eLanguage.English : RaiseEvent ErrMessage("No audio device is available" & vbCrLf & "Refresh_Audio_DeviceList")
+                    Case eLanguage.Hebrew_SE : RaiseEvent ErrMessage("אין התקני שמע זמינים" & vbCrLf & "Refresh_Audio_DeviceList")
                 End Select
             End If
             Return DeviceCount
@@ -698,9 +698,9 @@ Public Class cBassPlayer
                 If bErr = False Then ErrorReport("prAudioDeviceIndex", "BASS_Init")
             Else
                 Select Case pSettings.InterfaceLanguage
-                    Case 0
+                    Case eLanguage.English
                         RaiseEvent ErrMessage("No audio device is available" & vbCrLf & "prAudioDeviceIndex")
-                    Case 1
+                    Case eLanguage.Hebrew_SE
                         RaiseEvent ErrMessage("אין התקני שמע זמינים" & vbCrLf & "prAudioDeviceIndex")
                 End Select
             End If
@@ -772,9 +772,9 @@ Public Class cBassPlayer
         If device = 0 And ShowErr = True Then
             If Microphones Is Nothing Then
                 Select Case pSettings.InterfaceLanguage
-                    Case 0
+                    Case eLanguage.English
                         RaiseEvent ErrMessage("No microphone is available" & vbCrLf & "Refresh_Microphones_DeviceList")
-                    Case 1
+                    Case eLanguage.Hebrew_SE
                         RaiseEvent ErrMessage("אין מיקרופונים זמינים" & vbCrLf & "Refresh_Microphones_DeviceList")
                 End Select
             End If
@@ -805,9 +805,9 @@ Public Class cBassPlayer
         If ShowErr = True Then
             If DevArr Is Nothing Then
                 Select Case pSettings.InterfaceLanguage
-                    Case 0
+                    Case eLanguage.English
                         RaiseEvent ErrMessage("No audio device is available" & vbCrLf & "Refresh_Audio_DeviceList")
-                    Case 1
+                    Case eLanguage.Hebrew_SE
                         RaiseEvent ErrMessage("אין התקני שמע זמינים" & vbCrLf & "Refresh_Audio_DeviceList")
                 End Select
             End If
@@ -837,17 +837,17 @@ Public Class cBassPlayer
     End Function
 
     ''' <summary>
-    ''' Playback advances only through this 500 ms poll: once the channel reports 0 (stopped), Play
+    ''' Playback advances only through this 500 ms poll: once the channel reports stopped, Play
     ''' moves to the next row. A paused or playing channel is left alone, and CloseClip disables the
     ''' timer so a stop there does not advance.
     ''' </summary>
     Private Sub Timer1_Tick()
 
         Select Case prBASS_ACTIVE
-            Case = 0
+            Case BASSActive.BASS_ACTIVE_STOPPED
                 Play()
-            Case = BASSActive.BASS_ACTIVE_PLAYING
-            Case = BASSActive.BASS_ACTIVE_PAUSED
+            Case BASSActive.BASS_ACTIVE_PLAYING
+            Case BASSActive.BASS_ACTIVE_PAUSED
         End Select
     End Sub
 

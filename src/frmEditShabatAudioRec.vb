@@ -30,13 +30,13 @@ Public Class frmEditShabatAudioRec
                 With Bsp1
                     ' An empty list still splits into one empty name, which resolves to the Media
                     ' folder path itself.
-                    Dim txts() As String = Split(WavPath, "°")
+                    Dim txts() As String = Split(WavPath, Sep_String)
                     Dim i As Int16
                     For i = 0 To txts.Length - 1
                         txts(i) = MainPath & "Media\" & txts(i)
                     Next i
                     .prAudioFilesIndex = -1
-                    .prEvent_Type = 0
+                    .prEvent_Type = Event_Type_Alarm
                     .prVolume = pSettings.UserAlarmVolume
                     .prIsLoop = True
                     .prPlayListFiles = txts
@@ -137,10 +137,10 @@ Public Class frmEditShabatAudioRec
 
     Private Sub txtFileName1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileName1.TextChanged
         ' Shows one file name per line.
-        TextBox1.Text = txtFileName1.Text.Replace("°", vbCrLf)
+        TextBox1.Text = txtFileName1.Text.Replace(Sep_String, vbCrLf)
     End Sub
 
     Private Sub txtFileName2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileName2.TextChanged
-        TextBox2.Text = txtFileName2.Text.Replace("°", vbCrLf)
+        TextBox2.Text = txtFileName2.Text.Replace(Sep_String, vbCrLf)
     End Sub
 End Class

@@ -75,7 +75,7 @@ Public Class frmOptions
             uc1.prInterfaceLanguage = value
 
             Select Case InterfaceLanguage
-                Case 1
+                Case eLanguage.Hebrew_SE
                     Me.BtnOK.Text = "סגור"
                     Me.btnTeamViewer.Text = "שליטה מרחוק"
                     Me.chkShowSimulationButton.Text = "הצג זמן מדומה"
@@ -113,7 +113,7 @@ Public Class frmOptions
                     Me.btnSendFeedback.Text = "שלח"
                     Me.ToolTip1.SetToolTip(Me.btnSelectManuelAlarmFile, "בחר צלצול ידני להשמעה מיידית")
 
-                Case 0
+                Case eLanguage.English
                     Me.BtnOK.Text = "Close"
                     Me.lblVolume.Text = "Volume"
                     Me.lblAdvanceOptions.Text = "Options"
@@ -154,10 +154,10 @@ Public Class frmOptions
             End Select
 
             Select Case InterfaceLanguage
-                Case 1 'Hebrew
+                Case eLanguage.Hebrew_SE
                     Me.RightToLeft = Windows.Forms.RightToLeft.Yes
 
-                Case 0 'English
+                Case eLanguage.English
                     Me.RightToLeft = Windows.Forms.RightToLeft.No
             End Select
         End Set
@@ -191,7 +191,7 @@ Public Class frmOptions
     Private Sub rbnEnglish_CheckedChanged(sender As Object, e As System.EventArgs) Handles rbnEnglish.CheckedChanged
         If AfterNew Then
             If Me.rbnEnglish.Checked Then
-                frmMain.ConInterfaceLanguage = 0
+                frmMain.ConInterfaceLanguage = eLanguage.English
             End If
         End If
     End Sub
@@ -199,7 +199,7 @@ Public Class frmOptions
     Private Sub rbnHebrew_CheckedChanged(sender As Object, e As System.EventArgs) Handles rbnHebrew.CheckedChanged
         If AfterNew Then
             If Me.rbnHebrew.Checked Then
-                frmMain.ConInterfaceLanguage = 1
+                frmMain.ConInterfaceLanguage = eLanguage.Hebrew_SE
             End If
         End If
     End Sub
@@ -231,11 +231,11 @@ Public Class frmOptions
         conInterfaceLanguage = frmMain.ConInterfaceLanguage
 
         Select Case InterfaceLanguage
-            Case 1
+            Case eLanguage.Hebrew_SE
                 ' AfterNew is already True here, so checking the button writes the same language
                 ' back to frmMain.
                 Me.rbnHebrew.Checked = True
-            Case 0
+            Case eLanguage.English
                 Me.rbnEnglish.Checked = True
         End Select
 
@@ -317,10 +317,10 @@ Public Class frmOptions
             Clipboard.SetText(LINK)
 
             Select Case InterfaceLanguage
-                Case 1 'Hebrew
+                Case eLanguage.Hebrew_SE
                     MsgBox("כתובת הדוא""ל הועתקה ללוח המחשב")
 
-                Case 0 'English
+                Case eLanguage.English
                     MsgBox("Email address has been copied to your clipboard")
             End Select
         End Try
@@ -401,7 +401,7 @@ Public Class frmOptions
                 ' Media counts as already in place.
                 If Not File1.Contains(.InitialDirectory.ToLower) Then
                     Select Case InterfaceLanguage
-                        Case 1 'Hebrew
+                        Case eLanguage.Hebrew_SE
                             ' AbortRetryIgnore (2) plus OkCancel (1) adds up to 3, which is
                             ' YesNoCancel. Only Yes goes on; No or Cancel returns without changing
                             ' anything.
@@ -411,7 +411,7 @@ Public Class frmOptions
                                 Exit Sub
                             End If
 
-                        Case 0 'English
+                        Case eLanguage.English
                             If MsgBox("the select file is from another libary. copy to the Media directory ?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
 
                             Else
@@ -665,14 +665,14 @@ Public Class frmOptions
                 If Not fname.Directory.FullName = .InitialDirectory Then
                     ' This reads the language from pSettings, not from the form's own field.
                     Select Case pSettings.InterfaceLanguage
-                        Case 1 'Hebrew
+                        Case eLanguage.Hebrew_SE
                             If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית התוכנה?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
 
                             Else
                                 Exit Sub
                             End If
 
-                        Case 0 'English
+                        Case eLanguage.English
                             If MsgBox("the select file is from another libary. copy to the main directory ?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
 
                             Else

@@ -79,9 +79,9 @@ Module modAudioPerShabat
                 ' a Yes copies every selected file.
                 If Not s.Contains(.InitialDirectory) Then
                     Select Case pSettings.InterfaceLanguage
-                        Case 1 'Heb
+                        Case eLanguage.Hebrew_SE
                             If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית המדיה?", MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.MsgBoxRtlReading, Nothing) <> MsgBoxResult.Yes Then Exit Sub
-                        Case 0
+                        Case eLanguage.English
                             If MsgBox("the select file is from another libary. copy to the Media directory ?", MsgBoxStyle.YesNoCancel, Nothing) <> MsgBoxResult.Yes Then Exit Sub
                     End Select
                     iCopy = True
@@ -98,11 +98,11 @@ Module modAudioPerShabat
                 For i As Int16 = 0 To .FileNames.Length - 1
 
                     Dim fInfo As New System.IO.FileInfo(.FileNames(i))
-                    If i > 0 Then FileNameString &= "°"
+                    If i > 0 Then FileNameString &= Sep_String
                     FileNameString &= fInfo.Name
                     ' A missing file still adds its name to the string and counts as 0 toward the
                     ' total.
-                    If fInfo.Exists Then d = CInt(Bsp1.GetAudioDuration((.FileNames(i)))) Else showMsg("File not exist. " & fInfo.Name, 0, "Get_Filenames_String_A_Durations_Sum") : d = 0
+                    If fInfo.Exists Then d = CInt(Bsp1.GetAudioDuration((.FileNames(i)))) Else showMsg("File not exist. " & fInfo.Name, eLanguage.English, "Get_Filenames_String_A_Durations_Sum") : d = 0
                     FilesDuration += d : FilesDuration = FilesDuration
                 Next
 
@@ -364,24 +364,24 @@ Module modAudioPerShabat
             SunAngle -= HeightCorrection
         End If
         ' Summer time is applied only when Clock is 2; otherwise it is zero for this calculation.
-        If pSettings.Clock = 2 Then TP.nSummer = AutoSummerTime(CivilDateToJD(selCivilDate, TP.nTimeZone), TP) Else TP.nSummer = 0
+        If pSettings.Clock = cClock.Auto Then TP.nSummer = AutoSummerTime(CivilDateToJD(selCivilDate, TP.nTimeZone), TP) Else TP.nSummer = 0
         Date_NJD = CivilDateToJD(selCivilDate, TP.nSummer + TP.nTimeZone)
 
         SunSet_NJD = Set_Rise_JD(Date_NJD, TP, "Sun", SunAngle, "Setting")
         CandleTime = JdToDate(SunSet_NJD, TP.nSummer + TP.nTimeZone)
         SecondsSetting = CShort(CandleTime.Second)
 
-        ' Rules match the Round_ constants. Example: sunset 18:30:42 stays as is with 0, becomes
-        ' 18:31:00 with 1 (42 ≥ 30), 18:30:00 with 2, and 18:31:00 with 3. Under rule 3, a time
-        ' already on a whole minute is unchanged.
+        ' Example: sunset 18:30:42 stays as is with Round_With_Seconds, becomes 18:31:00 with
+        ' Round_Closest (42 ≥ 30), 18:30:00 with Round_Previous, and 18:31:00 with Round_Next. Under
+        ' Round_Next, a time already on a whole minute is unchanged.
         Select Case Round_Rule
-            Case 0
+            Case Round_With_Seconds
                 SecondsSetting = 0
-            Case 1
+            Case Round_Closest
                 If SecondsSetting < 30 Then SecondsSetting = -SecondsSetting Else SecondsSetting = 60 - SecondsSetting
-            Case 2
+            Case Round_Previous
                 SecondsSetting = -SecondsSetting
-            Case 3
+            Case Round_Next
                 If SecondsSetting > 0 Then SecondsSetting = -SecondsSetting + 60
 
         End Select
@@ -412,7 +412,7 @@ Module modAudioPerShabat
         Dim RetVal As MsgBoxResult = MsgBoxResult.Ok
         If Not AudioPerShabatTableChanged Then Return MsgBoxResult.Ok
         Dim TS As MsgBoxResult
-        If pSettings.InterfaceLanguage = 1 Then
+        If pSettings.InterfaceLanguage = eLanguage.Hebrew_SE Then
             TS = MsgBox("AudioPerShabat.txt" & vbNewLine & "קובץ השבתות שונה. האם ברצונך לאחסנו בכונן?",
                      MsgBoxStyle.YesNo, "מנגינות לערב שבת")
         Else

@@ -3,7 +3,7 @@ Imports CSS
 
 Public Class ucShabatAudio
 
-    Private InterfaceLanguage As Byte = 1
+    Private InterfaceLanguage As Byte = eLanguage.Hebrew_SE
     Private Play_Or_Stop As Boolean = True
 
     ''' <summary>
@@ -55,10 +55,10 @@ Public Class ucShabatAudio
                     'copy the sound file to the WorkDirectory ?
                     '=============================================
                     Select Case InterfaceLanguage
-                        Case 1
+                        Case eLanguage.Hebrew_SE
                             ' No and Cancel both leave the setting unchanged.
                             If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית המדיה?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.MsgBoxRtlReading) <> MsgBoxResult.Yes Then Exit Sub
-                        Case 0
+                        Case eLanguage.English
                             If MsgBox("the select file is from another libary. copy to the Media directory ?", vbYesNoCancel) <> MsgBoxResult.Yes Then Exit Sub
                     End Select
                     bCopyfile = True
@@ -95,7 +95,7 @@ Public Class ucShabatAudio
                     .CloseClip()
                     Dim sFiles(0) As String
                     sFiles(0) = MainPath & "Media\" & pSettings.DefaultShabatAudioFileName
-                    .prEvent_Type = 0
+                    .prEvent_Type = Event_Type_Alarm
                     .prVolume = pSettings.UserAlarmVolume
                     .prIsLoop = True
                     .prPlayListFiles = sFiles
