@@ -378,14 +378,13 @@ Public Class cBassPlayer
     End Sub
 
     Private Sub SetMicVolume()
-        Dim bTrue As Boolean = True
         If Microphones.Length > 0 Then
             Select Case Me.myMicOnOff
                 Case False
                     ' Input 0 of the current recording device is switched. The same call carries
                     ' the volume.
                     bErr = BASS_RecordSetInput(0, BASSInput.BASS_INPUT_OFF, Me.myMicVolume)
-                Case bTrue
+                Case True
                     bErr = BASS_RecordSetInput(0, BASSInput.BASS_INPUT_ON, Me.myMicVolume)
             End Select
 
@@ -519,7 +518,7 @@ Public Class cBassPlayer
                         ' BASS device numbers are one above DevArr indexes, because
                         ' Refresh_Audio_DeviceList stores BASS device i at DevArr(i - 1). For
                         ' example, index 0 initialises BASS device 1.
-                        bErr = Bass.BASS_Init(Convert.ToInt32(myDeviceIndex + 1), 44100, BASSInit.BASS_DEVICE_DEFAULT, New IntPtr(Me.prWinInt))
+                        bErr = Bass.BASS_Init(myDeviceIndex + 1, 44100, BASSInit.BASS_DEVICE_DEFAULT, New IntPtr(Me.prWinInt))
                         OpenMediaFile(MediaFile)
                         bErr = BASS_ChannelPlay(stream, False)
                     Case Else
@@ -694,7 +693,7 @@ Public Class cBassPlayer
             BASS_Free()
             If Not DevArr Is Nothing Then
 
-                bErr = Bass.BASS_Init(Convert.ToInt32(myDeviceIndex + 1), 44100, BASSInit.BASS_DEVICE_DEFAULT, New IntPtr(Me.prWinInt))
+                bErr = Bass.BASS_Init(myDeviceIndex + 1, 44100, BASSInit.BASS_DEVICE_DEFAULT, New IntPtr(Me.prWinInt))
                 If bErr = False Then ErrorReport("prAudioDeviceIndex", "BASS_Init")
             Else
                 Select Case pSettings.InterfaceLanguage
@@ -832,8 +831,7 @@ Public Class cBassPlayer
 
     Public Function getDuration() As Double
         Dim bytes As Int64 = Bass.BASS_ChannelGetLength(stream, BASSMode.BASS_POS_BYTES)
-        Dim len As Double = Bass.BASS_ChannelBytes2Seconds(stream, bytes)
-        Return len
+        Return Bass.BASS_ChannelBytes2Seconds(stream, bytes)
     End Function
 
     ''' <summary>

@@ -92,9 +92,7 @@ Public Class frmOptions
                     Me.lnkUpdate.Text = "עדכן את התוכנה"
                     Me.lnkCredit.Text = "עיצוב אייקונים - איקוניה"
                     Me.lblAuthor.Text = "פיתוח התוכנה - בלסופט" + Chr(13) + Chr(10) + "הדוגמה 1 עיר לדוגמה 0000000" + Chr(13) + Chr(10) + "ישראל  טל' 03-5550100"
-                    ' The language names keep their own script in both interface languages.
-                    Me.rbnEnglish.Text = Me.rbnEnglish.Text
-                    Me.rbnHebrew.Text = Me.rbnHebrew.Text
+                    ' rbnEnglish and rbnHebrew keep their own script in both interface languages.
                     Me.rbnJewishNo.Text = "לא"
                     Me.rbnJewishYes.Text = "כן"
                     Me.Text = ""
@@ -131,8 +129,6 @@ Public Class frmOptions
                     Me.lnkUpdate.Text = "Update Software"
                     Me.lnkCredit.Text = "Design Icons - Iconia"
                     Me.chkEnableDryContact.Text = "Dry Contact Control"
-                    Me.rbnEnglish.Text = Me.rbnEnglish.Text
-                    Me.rbnHebrew.Text = Me.rbnHebrew.Text
                     Me.rbnJewishNo.Text = "No"
                     Me.rbnJewishYes.Text = "Yes"
                     Me.Text = ""
@@ -218,8 +214,6 @@ Public Class frmOptions
 
     End Sub
     Private Sub frmOptions_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Dim ProcessorDiskDriveId As String
-        Dim OptionVisible As Boolean = True
 
         Me.lnkMail.Text = "support@bellsoft.example"
         Me.lnkWebsite.Text = "http://www.bellsoft.example"
@@ -242,8 +236,7 @@ Public Class frmOptions
         Select Case frmMain.conIsJewish
             Case False
                 Me.rbnJewishNo.Checked = True
-            ' OptionVisible is always True here, so this is the True case.
-            Case OptionVisible
+            Case True
                 Me.rbnJewishYes.Checked = True
         End Select
 
@@ -277,8 +270,7 @@ Public Class frmOptions
         ' makes this assignment throw.
         Me.nudVolume.Value = pSettings.UserAlarmVolume
 
-        ProcessorDiskDriveId = frmMain.prProcessorDiskDriveId
-        uc1.SetData(ProcessorDiskDriveId)
+        uc1.SetData(frmMain.prProcessorDiskDriveId)
 
     End Sub
 
@@ -339,9 +331,7 @@ Public Class frmOptions
         ' Sender is late-bound. The button being unchecked raises the event too and is ignored, so
         ' only the newly checked one switches the tab.
         If sender.checked Then
-            Dim senderName As Object = sender.name
-
-            Select Case senderName
+            Select Case sender.name
                 Case Me.rbnLanguage.Name
                     Me.Tc1.SelectedTab = Me.tpInterface
                 Case Me.rbnLicense.Name
@@ -386,9 +376,7 @@ Public Class frmOptions
         With OpenFileDialog
             Select Case btnName
                 Case btnSelectManuelAlarmFile.Name
-                    ' Replace applies only to the literal, so the result is MainPath followed by
-                    ' "Media" with no trailing backslash.
-                    .InitialDirectory = MainPath + "Media\".Replace("\", "")
+                    .InitialDirectory = MainPath + "Media"
             End Select
             .Multiselect = False
             .Filter = "Audio Files(*.MP3;*.SND;*.WAV;*.WMA;*.WMV)|*.MP3;*.SND;*.WAV;*.WMA;*.WMV"
@@ -402,10 +390,8 @@ Public Class frmOptions
                 If Not File1.Contains(.InitialDirectory.ToLower) Then
                     Select Case InterfaceLanguage
                         Case eLanguage.Hebrew_SE
-                            ' AbortRetryIgnore (2) plus OkCancel (1) adds up to 3, which is
-                            ' YesNoCancel. Only Yes goes on; No or Cancel returns without changing
-                            ' anything.
-                            If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית המדיה?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
+                            ' Only Yes goes on; No or Cancel returns without changing anything.
+                            If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית המדיה?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
 
                             Else
                                 Exit Sub
@@ -648,7 +634,6 @@ Public Class frmOptions
     Private Sub btnImport_Click(sender As System.Object, e As System.EventArgs) Handles btnImport.Click
         Dim OpenFileDialog As New OpenFileDialog
         Dim fname As System.IO.FileInfo
-        Dim File1 As String
 
         With OpenFileDialog
             ' The trailing backslash is trimmed so the path can match DirectoryInfo.FullName,
@@ -659,14 +644,13 @@ Public Class frmOptions
             .Filter = "ttt Files(*.ttt)|*.ttt"
 
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                File1 = .FileName
                 fname = New System.IO.FileInfo(.FileName)
 
                 If Not fname.Directory.FullName = .InitialDirectory Then
                     ' This reads the language from pSettings, not from the form's own field.
                     Select Case pSettings.InterfaceLanguage
                         Case eLanguage.Hebrew_SE
-                            If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית התוכנה?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
+                            If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית התוכנה?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
 
                             Else
                                 Exit Sub

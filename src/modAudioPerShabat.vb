@@ -67,7 +67,7 @@ Module modAudioPerShabat
     Public Sub Get_Filenames_String_A_Durations_Sum(ByRef FileNameString As String, ByRef FilesDuration As Integer)
         Dim ofd As New System.Windows.Forms.OpenFileDialog()
         With ofd
-            .InitialDirectory = MainPath & "Media\".Replace("\", "")
+            .InitialDirectory = MainPath & "Media"
             .Multiselect = True
             .Filter = "Audio Files(*.MP3;*.MP4;*.M4A;*.M4A;*.SND;*.WAV;*.WMA;*.WMV)|*.MP3;*.MP4;*.M4A;*.SND;*.WAV;*.WMA;*.WMV"
 
@@ -80,7 +80,7 @@ Module modAudioPerShabat
                 If Not s.Contains(.InitialDirectory) Then
                     Select Case pSettings.InterfaceLanguage
                         Case eLanguage.Hebrew_SE
-                            If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית המדיה?", MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.MsgBoxRtlReading, Nothing) <> MsgBoxResult.Yes Then Exit Sub
+                            If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית המדיה?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.MsgBoxRtlReading, Nothing) <> MsgBoxResult.Yes Then Exit Sub
                         Case eLanguage.English
                             If MsgBox("the select file is from another libary. copy to the Media directory ?", MsgBoxStyle.YesNoCancel, Nothing) <> MsgBoxResult.Yes Then Exit Sub
                     End Select
@@ -102,8 +102,8 @@ Module modAudioPerShabat
                     FileNameString &= fInfo.Name
                     ' A missing file still adds its name to the string and counts as 0 toward the
                     ' total.
-                    If fInfo.Exists Then d = CInt(Bsp1.GetAudioDuration((.FileNames(i)))) Else showMsg("File not exist. " & fInfo.Name, eLanguage.English, "Get_Filenames_String_A_Durations_Sum") : d = 0
-                    FilesDuration += d : FilesDuration = FilesDuration
+                    If fInfo.Exists Then d = CInt(Bsp1.GetAudioDuration(.FileNames(i))) Else showMsg("File not exist. " & fInfo.Name, eLanguage.English, "Get_Filenames_String_A_Durations_Sum") : d = 0
+                    FilesDuration += d
                 Next
 
             End If
@@ -142,18 +142,12 @@ Module modAudioPerShabat
         'האם יש שיר לר״ת לפי טבלת השירים הכללית?
         Dim hagName As String
 
-        Dim CandleDate As Hebrew_Date = CivilDateToHebrew_Date(selCivilDate, TP.nTimeZone)
-        Dim SaturdayHebDate As Hebrew_Date = CivilDateToHebrew_Date(AddDaysToCivilDate(selCivilDate, 1), TP.nTimeZone)
-        Dim RetVal As Boolean = True
         Dim MyShabat As String = pSettings.DefaultShabatAudioFileName
         Dim DurationSeconds As Int16 = CShort(pSettings.DefaultShabatAudioDuration)
         hagName = Chag_Shabat_By_CivilDate(CivilDateToJD(selCivilDate, TP.nTimeZone), TP)
         ' This is the same pair of parts as in CheckAudioPerShabat, in reverse order. Only that
         ' exact string counts as a Rabenu Tam day.
-        RetVal = hagName = "חג-שבת&חול"
-
-
-        If Not RetVal Then
+        If hagName <> "חג-שבת&חול" Then
             RabenuTamDayAudio = False
             Return NoAudio
         End If
@@ -193,13 +187,11 @@ Module modAudioPerShabat
 
         Dim CandleDate As Hebrew_Date = CivilDateToHebrew_Date(selCivilDate, TP.nTimeZone)
         Dim SaturdayHebDate As Hebrew_Date = CivilDateToHebrew_Date(AddDaysToCivilDate(selCivilDate, 1), TP.nTimeZone)
-        Dim RetVal As Boolean = True
         Dim hagName As String
         Dim MinutesBeforeSunSet As Int16
         Dim DurationSeconds As Int16
         hagName = Chag_Shabat_By_CivilDate(CivilDateToJD(selCivilDate, TP.nTimeZone), TP)
-        RetVal = hagName = "חול&חג-שבת"
-        If Not RetVal Then Return NoAudio
+        If hagName <> "חול&חג-שבת" Then Return NoAudio
         ' Weekday 6 takes the weekly-reading branch. Any other eve uses the holiday name of the
         ' following day.
         If HebDateToDay(CandleDate, TP.nTimeZone) = 6 Then
@@ -350,7 +342,6 @@ Module modAudioPerShabat
         'calculate candle lighting for the date in calendar.
         Dim CandleTime As DateTime
         Dim SecondsSetting As Int16
-        Dim CandleSeconds As Int32
         Dim Date_NJD As Double
         ' -0.833° is the usual sun altitude for sunset, allowing for refraction and the sun's
         ' radius. Height lowers it further.
@@ -386,8 +377,6 @@ Module modAudioPerShabat
 
         End Select
 
-        CandleSeconds += SecondsSetting
-
         Dim t As TimeSpan = CandleTime.TimeOfDay
 
         ' Seconds after local midnight, in the same scale as selCivilDate.Hours × 3600 in the
@@ -399,9 +388,7 @@ Module modAudioPerShabat
 
 
     Friend Function CreateNewTable() As DataTable
-        Dim dtTemp1 As New DataTable
-        dtTemp1 = ConvertTextToDataTable(My.Resources.Shabatot_Names_List)
-        Return dtTemp1
+        Return ConvertTextToDataTable(My.Resources.Shabatot_Names_List)
     End Function
 
     ''' <summary>

@@ -44,7 +44,7 @@ Module ModChangesFunctions
 
     Public Function Temp8_5(ByVal TP As PlaceProperties) As BaseTime
         With Temp8_5
-            If IsChool(TP) Then .Num = -8.5 Else .Num = -8.5
+            .Num = -8.5
             .Type = "Nightfall 8.5"
             .ConsiderLocationAlt = False
         End With

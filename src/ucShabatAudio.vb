@@ -99,8 +99,7 @@ Public Class ucShabatAudio
                     .prVolume = pSettings.UserAlarmVolume
                     .prIsLoop = True
                     .prPlayListFiles = sFiles
-                    Dim isLoop As Boolean = True
-                    Bsp1.Play_Playlist(New String() {sFiles(0)}, pSettings.UserAlarmVolume, isLoop)
+                    Bsp1.Play_Playlist(New String() {sFiles(0)}, pSettings.UserAlarmVolume, True)
                     btnPlay.Image = My.Resources.Z_Pause
                 End With
             Else
