@@ -214,6 +214,7 @@ Public Class frmOptions
 
     End Sub
     Private Sub frmOptions_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Dim ProcessorDiskDriveId As String
 
         Me.lnkMail.Text = "support@bellsoft.example"
         Me.lnkWebsite.Text = "http://www.bellsoft.example"
@@ -270,7 +271,8 @@ Public Class frmOptions
         ' makes this assignment throw.
         Me.nudVolume.Value = pSettings.UserAlarmVolume
 
-        uc1.SetData(frmMain.prProcessorDiskDriveId)
+        ProcessorDiskDriveId = frmMain.prProcessorDiskDriveId
+        uc1.SetData(ProcessorDiskDriveId)
 
     End Sub
 
@@ -634,6 +636,7 @@ Public Class frmOptions
     Private Sub btnImport_Click(sender As System.Object, e As System.EventArgs) Handles btnImport.Click
         Dim OpenFileDialog As New OpenFileDialog
         Dim fname As System.IO.FileInfo
+        Dim File1 As String
 
         With OpenFileDialog
             ' The trailing backslash is trimmed so the path can match DirectoryInfo.FullName,
@@ -644,19 +647,20 @@ Public Class frmOptions
             .Filter = "ttt Files(*.ttt)|*.ttt"
 
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
+                File1 = .FileName
                 fname = New System.IO.FileInfo(.FileName)
 
                 If Not fname.Directory.FullName = .InitialDirectory Then
                     ' This reads the language from pSettings, not from the form's own field.
                     Select Case pSettings.InterfaceLanguage
-                        Case eLanguage.Hebrew_SE
-                            If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית התוכנה?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
+                        Case 1 'Hebrew
+                            If MsgBox("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית התוכנה?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxRtlReading) = MsgBoxResult.Yes Then
 
                             Else
                                 Exit Sub
                             End If
 
-                        Case eLanguage.English
+                        Case 0 'English
                             If MsgBox("the select file is from another libary. copy to the main directory ?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
 
                             Else
